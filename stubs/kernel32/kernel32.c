@@ -32,10 +32,10 @@ static char *slurp(const char *file)
     return text;
 }
 
-/* Looks for key in section. Returns 2 where the key is there (*line: the start of its line,
- * *value: the start of its value, *after: the start of the next line), 1 where only the section
- * is (*after: the end of its last entry), 0 where neither is. */
-static int find(char *text, const char *section, const char *key, char **line, char **value, char **after)
+/* Looks for key in section. Returns 2 where the key is there (*value: the start of its value,
+ * *after: the start of the next line), 1 where only the section is (*after: the end of its last
+ * entry), 0 where neither is. */
+static int find(char *text, const char *section, const char *key, char **value, char **after)
 {
     char *p, *next, buf[4096];
     int in_section = 0, found = 0;
@@ -55,7 +55,6 @@ static int find(char *text, const char *section, const char *key, char **line, c
             if (eq) {
                 *eq = '\0';
                 if (strcasecmp(trim(t), key) == 0) {
-                    *line = p;
                     *value = p + (trim(eq + 1) - buf);
                     return 2;
                 }
@@ -68,11 +67,11 @@ static int find(char *text, const char *section, const char *key, char **line, c
 int GetPrivateProfileStringA(const char *section, const char *key, const char *def,
                              char *returned, int size, const char *file)
 {
-    char *text = slurp(file), *line, *value, *after;
+    char *text = slurp(file), *value, *after;
     const char *result = def ? def : "";
     size_t len;
     int count;
-    if (text && find(text, section, key, &line, &value, &after) == 2) {
+    if (text && find(text, section, key, &value, &after) == 2) {
         /* the value runs to the end of its line, spaces and CR dropped */
         len = after - value;
         while (len && isspace((unsigned char)value[len - 1])) len--;
@@ -96,22 +95,23 @@ int GetPrivateProfileStringA(const char *section, const char *key, const char *d
 int WritePrivateProfileStringA(const char *section, const char *key, const char *value,
                                const char *file)
 {
-    char *text = slurp(file), *line, *old, *after, *keep_to, *eol;
+    char *text = slurp(file), *old, *after, *keep_to, *eol;
     FILE *f;
     int found;
     if (!text) text = calloc(1, 1);
     eol = strstr(text, "\r\n") ? "\r\n" : "\n";
-    found = find(text, section, key, &line, &old, &after);
-    /* the key's line is replaced; a new key goes after its section's last entry, a new
+    found = find(text, section, key, &old, &after);
+    /* a key's value is replaced; a new key goes after its section's last entry, a new
      * section at the end */
     if (found == 0) after = text + strlen(text);
-    keep_to = found == 2 ? line : after;
+    keep_to = found == 2 ? old : after;
     f = fopen(file, "wb");
     if (!f) { free(text); return 0; }
     fwrite(text, 1, keep_to - text, f);
-    if (keep_to > text && keep_to[-1] != '\n') fputs(eol, f);
+    if (found != 2 && keep_to > text && keep_to[-1] != '\n') fputs(eol, f);
     if (found == 0) fprintf(f, "[%s]%s", section, eol);
-    fprintf(f, "%s=%s%s", key, value, eol);
+    if (found != 2) fprintf(f, "%s=", key);
+    fprintf(f, "%s%s", value, eol);
     fputs(after, f);
     fclose(f);
     free(text);
