@@ -373,6 +373,9 @@ Public Class Garnetia
 
     Private Sub Garnetia_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
+        ' Mono's NotifyIcon does not join the components container, so the form's Dispose
+        ' misses it and its finalizer fails at exit while the tray icon is shown.
+        NotifyIcon1.Dispose()
         ' csapp is assigned only in Button2_Click_2, so it is usually Nothing here. Resume Next
         ' lets the form close when these calls fail.
         On Error Resume Next
