@@ -313,14 +313,15 @@ Public Class Garnetia
     Private Sub ProgressBar1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProgressBar1.Click, ProgressBar2.Click
 
         '// AG01
-        ProgressBar1.Minimum = 0
-        ProgressBar1.Maximum = 100
-        ProgressBar1.Value = 0
-        ProgressBar1.ForeColor = Color.Bisque ' ausgrauen
-        For i As Int32 = 1 To CInt(ProgressBar1.Maximum = 100)
+        Dim bar As ProgressBar = CType(sender, ProgressBar)
+        bar.Minimum = 0
+        bar.Maximum = 100
+        bar.Value = 0
+        bar.ForeColor = Color.Bisque ' ausgrauen
+        For i As Int32 = 1 To bar.Maximum
 
-            ProgressBar1.Value = 0
-            ProgressBar1.Value = i
+            bar.Value = 0
+            bar.Value = i
         Next
     End Sub
 
