@@ -387,10 +387,12 @@ Public Class Garnetia
 
 
     ''' <summary>
-    ''' One handler serves both single and double click and toggles the window between shown and
-    ''' hidden.
+    ''' A left click or double click on the tray icon toggles the window between shown and hidden.
+    ''' Only the first press counts, as a double click also raises a click; the right button is left
+    ''' to the menu.
     ''' </summary>
-    Private Sub NotifyIcon1_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles NotifyIcon1.MouseClick, NotifyIcon1.MouseDoubleClick
+    Private Sub NotifyIcon1_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles NotifyIcon1.MouseDown
+        If e.Button <> MouseButtons.Left OrElse e.Clicks <> 1 Then Exit Sub
         Me.NotifyIcon1.ContextMenu = Me.ContextMenu
         If Me.Visible = True Then
             Me.Visible = False

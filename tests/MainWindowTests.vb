@@ -68,9 +68,9 @@ Public Class MainWindowTests
     Public Sub TrayIconClickTogglesTheWindow()
         Dim window = ShowMainWindow()
         Dim click = GetType(Garnetia).GetMethod("NotifyIcon1_MouseDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-        click.Invoke(window, {window.NotifyIcon1, Nothing})
+        click.Invoke(window, {window.NotifyIcon1, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
         Assert.False(window.Visible)
-        click.Invoke(window, {window.NotifyIcon1, Nothing})
+        click.Invoke(window, {window.NotifyIcon1, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
         Assert.True(window.Visible)
     End Sub
 
