@@ -22,9 +22,9 @@ Partial Class Garnetia
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Garnetia))
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
-        Me.DasdfasdfToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.AdfdfToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.SdfgToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.DateiToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.EinstellungenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.VerzeichnisseToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AnzahLabelslLinie2 = New System.Windows.Forms.TextBox()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.ChargeLinie2 = New System.Windows.Forms.TextBox()
@@ -53,32 +53,32 @@ Partial Class Garnetia
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.DasdfasdfToolStripMenuItem})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.DateiToolStripMenuItem})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(839, 29)
         Me.MenuStrip1.TabIndex = 0
         Me.MenuStrip1.Text = "MenuStrip1"
         '
-        'DasdfasdfToolStripMenuItem
+        'DateiToolStripMenuItem
         '
-        Me.DasdfasdfToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AdfdfToolStripMenuItem})
-        Me.DasdfasdfToolStripMenuItem.Name = "DasdfasdfToolStripMenuItem"
-        Me.DasdfasdfToolStripMenuItem.Size = New System.Drawing.Size(62, 25)
-        Me.DasdfasdfToolStripMenuItem.Text = "Datei"
+        Me.DateiToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.EinstellungenToolStripMenuItem})
+        Me.DateiToolStripMenuItem.Name = "DateiToolStripMenuItem"
+        Me.DateiToolStripMenuItem.Size = New System.Drawing.Size(62, 25)
+        Me.DateiToolStripMenuItem.Text = "Datei"
         '
-        'AdfdfToolStripMenuItem
+        'EinstellungenToolStripMenuItem
         '
-        Me.AdfdfToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SdfgToolStripMenuItem})
-        Me.AdfdfToolStripMenuItem.Name = "AdfdfToolStripMenuItem"
-        Me.AdfdfToolStripMenuItem.Size = New System.Drawing.Size(196, 26)
-        Me.AdfdfToolStripMenuItem.Text = "Einstellungen"
+        Me.EinstellungenToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.VerzeichnisseToolStripMenuItem})
+        Me.EinstellungenToolStripMenuItem.Name = "EinstellungenToolStripMenuItem"
+        Me.EinstellungenToolStripMenuItem.Size = New System.Drawing.Size(196, 26)
+        Me.EinstellungenToolStripMenuItem.Text = "Einstellungen"
         '
-        'SdfgToolStripMenuItem
+        'VerzeichnisseToolStripMenuItem
         '
-        Me.SdfgToolStripMenuItem.Name = "SdfgToolStripMenuItem"
-        Me.SdfgToolStripMenuItem.Size = New System.Drawing.Size(198, 26)
-        Me.SdfgToolStripMenuItem.Text = "Verzeichnisse"
+        Me.VerzeichnisseToolStripMenuItem.Name = "VerzeichnisseToolStripMenuItem"
+        Me.VerzeichnisseToolStripMenuItem.Size = New System.Drawing.Size(198, 26)
+        Me.VerzeichnisseToolStripMenuItem.Text = "Verzeichnisse"
         '
         'AnzahLabelslLinie2
         '
@@ -342,9 +342,9 @@ Partial Class Garnetia
     Friend WithEvents ChargeLinie1 As System.Windows.Forms.TextBox
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents DasdfasdfToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents AdfdfToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents SdfgToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DateiToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EinstellungenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VerzeichnisseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents neueCharge1 As System.Windows.Forms.Button
     Friend WithEvents neueCharge2 As System.Windows.Forms.Button
     Friend WithEvents Button1 As System.Windows.Forms.Button

@@ -217,7 +217,7 @@ Public Class Garnetia
         logstream2.Close()
     End Sub
 
-    Private Sub SdfgToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SdfgToolStripMenuItem.Click
+    Private Sub VerzeichnisseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VerzeichnisseToolStripMenuItem.Click
 
         LoginSettings.Visible = True
 
@@ -333,12 +333,12 @@ Public Class Garnetia
 
     End Sub
 
-    Private Sub DasdfasdfToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DasdfasdfToolStripMenuItem.Click
+    Private Sub DateiToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DateiToolStripMenuItem.Click
 
     End Sub
 
 
-    Private Sub AdfdfToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AdfdfToolStripMenuItem.Click
+    Private Sub EinstellungenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EinstellungenToolStripMenuItem.Click
 
     End Sub
 

@@ -10,9 +10,9 @@ Module mdoLng
         ' The window title is fixed and never comes from the language file.
         Garnetia.Text = "GarneTia SOLLAVO - G01872 V1.0.3"
         ' The third argument is the key name, so it must match the entry in lngs.ini exactly.
-        Garnetia.SdfgToolStripMenuItem.Text = readINI.readingall("txtTitel1 ", language, "mnuFolder", "cccc", lngfile)
-        Garnetia.DasdfasdfToolStripMenuItem.Text = readINI.readingall("txtTitel1 ", language, "mnuDatei", "cccc", lngfile)
-        Garnetia.AdfdfToolStripMenuItem.Text = readINI.readingall("txtTitel1 ", language, "mnuSetting", "cccc", lngfile)
+        Garnetia.VerzeichnisseToolStripMenuItem.Text = readINI.readingall("txtTitel1 ", language, "mnuFolder", "cccc", lngfile)
+        Garnetia.DateiToolStripMenuItem.Text = readINI.readingall("txtTitel1 ", language, "mnuDatei", "cccc", lngfile)
+        Garnetia.EinstellungenToolStripMenuItem.Text = readINI.readingall("txtTitel1 ", language, "mnuSetting", "cccc", lngfile)
 
         ' Each of these captions is overwritten before the second language is appended, so
         ' rerunning this after a language change does not stack old text.

@@ -12,7 +12,7 @@ Public Class MainWindowTests
         Assert.Equal("Zařízení linka 1" & vbCrLf & "Plant line 1", window.Label3.Text)
         Assert.Equal("Nová šarže" & vbCrLf & "New batch", window.neueCharge2.Text)
         Assert.Equal({"Soubor", "Nastavení", "Adresáře"},
-                     {window.DasdfasdfToolStripMenuItem.Text, window.AdfdfToolStripMenuItem.Text, window.SdfgToolStripMenuItem.Text})
+                     {window.DateiToolStripMenuItem.Text, window.EinstellungenToolStripMenuItem.Text, window.VerzeichnisseToolStripMenuItem.Text})
         Assert.Equal({"A100", "15.12.2026 06:00:00", "250"}, {window.ChargeLinie1.Text, window.Label7.Text, window.AnzahLabelslLinie1.Text})
         Assert.Equal({"B200", "15.12.2026 07:00:00", "500"}, {window.ChargeLinie2.Text, window.Label8.Text, window.AnzahLabelslLinie2.Text})
         Assert.Equal(ProgressBarStyle.Marquee, window.ProgressBar1.Style)

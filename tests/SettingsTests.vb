@@ -5,7 +5,7 @@ Public Class SettingsTests
     Public Sub RightPasswordOpensTheSettingsWindow()
         File.AppendAllLines(IniFile, {"[Zugang]", "SettingsPW=geheim"})
         Dim window = ShowMainWindow()
-        window.SdfgToolStripMenuItem.PerformClick()
+        window.VerzeichnisseToolStripMenuItem.PerformClick()
         Dim prompt = Global.WindowsApplication1.My.Forms.LoginSettings
         Assert.True(prompt.Visible)
 
