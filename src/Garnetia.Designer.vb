@@ -25,14 +25,14 @@ Partial Class Garnetia
         Me.DateiToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.EinstellungenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.VerzeichnisseToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.AnzahLabelslLinie2 = New System.Windows.Forms.TextBox()
+        Me.AnzahlLabelsLinie2 = New System.Windows.Forms.TextBox()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.ChargeLinie2 = New System.Windows.Forms.TextBox()
         Me.Label4 = New System.Windows.Forms.Label()
         Me.Label6 = New System.Windows.Forms.Label()
         Me.btnSpeichernLinie2 = New System.Windows.Forms.Button()
         Me.btnSpeichernLinie1 = New System.Windows.Forms.Button()
-        Me.AnzahLabelslLinie1 = New System.Windows.Forms.TextBox()
+        Me.AnzahlLabelsLinie1 = New System.Windows.Forms.TextBox()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.ChargeLinie1 = New System.Windows.Forms.TextBox()
         Me.Label5 = New System.Windows.Forms.Label()
@@ -80,13 +80,13 @@ Partial Class Garnetia
         Me.VerzeichnisseToolStripMenuItem.Size = New System.Drawing.Size(198, 26)
         Me.VerzeichnisseToolStripMenuItem.Text = "Verzeichnisse"
         '
-        'AnzahLabelslLinie2
+        'AnzahlLabelsLinie2
         '
-        Me.AnzahLabelslLinie2.Enabled = False
-        Me.AnzahLabelslLinie2.Location = New System.Drawing.Point(615, 322)
-        Me.AnzahLabelslLinie2.Name = "AnzahLabelslLinie2"
-        Me.AnzahLabelslLinie2.Size = New System.Drawing.Size(52, 22)
-        Me.AnzahLabelslLinie2.TabIndex = 21
+        Me.AnzahlLabelsLinie2.Enabled = False
+        Me.AnzahlLabelsLinie2.Location = New System.Drawing.Point(615, 322)
+        Me.AnzahlLabelsLinie2.Name = "AnzahlLabelsLinie2"
+        Me.AnzahlLabelsLinie2.Size = New System.Drawing.Size(52, 22)
+        Me.AnzahlLabelsLinie2.TabIndex = 21
         '
         'Label2
         '
@@ -146,13 +146,13 @@ Partial Class Garnetia
         Me.btnSpeichernLinie1.Text = "Speichern"
         Me.btnSpeichernLinie1.UseVisualStyleBackColor = True
         '
-        'AnzahLabelslLinie1
+        'AnzahlLabelsLinie1
         '
-        Me.AnzahLabelslLinie1.Enabled = False
-        Me.AnzahLabelslLinie1.Location = New System.Drawing.Point(192, 330)
-        Me.AnzahLabelslLinie1.Name = "AnzahLabelslLinie1"
-        Me.AnzahLabelslLinie1.Size = New System.Drawing.Size(60, 22)
-        Me.AnzahLabelslLinie1.TabIndex = 15
+        Me.AnzahlLabelsLinie1.Enabled = False
+        Me.AnzahlLabelsLinie1.Location = New System.Drawing.Point(192, 330)
+        Me.AnzahlLabelsLinie1.Name = "AnzahlLabelsLinie1"
+        Me.AnzahlLabelsLinie1.Size = New System.Drawing.Size(60, 22)
+        Me.AnzahlLabelsLinie1.TabIndex = 15
         '
         'Label3
         '
@@ -305,14 +305,14 @@ Partial Class Garnetia
         Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.neueCharge2)
         Me.Controls.Add(Me.neueCharge1)
-        Me.Controls.Add(Me.AnzahLabelslLinie2)
+        Me.Controls.Add(Me.AnzahlLabelsLinie2)
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.ChargeLinie2)
         Me.Controls.Add(Me.Label4)
         Me.Controls.Add(Me.Label6)
         Me.Controls.Add(Me.btnSpeichernLinie2)
         Me.Controls.Add(Me.btnSpeichernLinie1)
-        Me.Controls.Add(Me.AnzahLabelslLinie1)
+        Me.Controls.Add(Me.AnzahlLabelsLinie1)
         Me.Controls.Add(Me.Label3)
         Me.Controls.Add(Me.ChargeLinie1)
         Me.Controls.Add(Me.Label5)
@@ -330,14 +330,14 @@ Partial Class Garnetia
 
     End Sub
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
-    Friend WithEvents AnzahLabelslLinie2 As System.Windows.Forms.TextBox
+    Friend WithEvents AnzahlLabelsLinie2 As System.Windows.Forms.TextBox
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents ChargeLinie2 As System.Windows.Forms.TextBox
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents btnSpeichernLinie2 As System.Windows.Forms.Button
     Friend WithEvents btnSpeichernLinie1 As System.Windows.Forms.Button
-    Friend WithEvents AnzahLabelslLinie1 As System.Windows.Forms.TextBox
+    Friend WithEvents AnzahlLabelsLinie1 As System.Windows.Forms.TextBox
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents ChargeLinie1 As System.Windows.Forms.TextBox
     Friend WithEvents Label5 As System.Windows.Forms.Label

@@ -123,8 +123,8 @@ Public Class Garnetia
         ' BaseDirectory ends with a path separator, so the file name is appended without one.
         logfile1 = App_Path() & "chargelog1.log"
         logfile2 = App_Path() & "chargelog2.log"
-        AnzahLabelslLinie1.Text = StandardMEnge1
-        AnzahLabelslLinie2.Text = StandardMEnge2
+        AnzahlLabelsLinie1.Text = StandardMEnge1
+        AnzahlLabelsLinie2.Text = StandardMEnge2
 
 
         ' The job file existing is what marks a running batch. Load first assumes one is running
@@ -158,7 +158,7 @@ Public Class Garnetia
         Dim wr1 As New StreamWriter(trigger1)
         wr1.Write(programmfolder & "\" & EtikettenFolder1 & "\" & EtiketteLAB1 & vbCrLf)
         wr1.Write(printername1 & vbCrLf)
-        ' The quantity comes from the INI value, not from AnzahLabelslLinie1. That text box is
+        ' The quantity comes from the INI value, not from AnzahlLabelsLinie1. That text box is
         ' disabled in the designer and only shows this value.
         wr1.Write(StandardMEnge1 & vbCrLf)
         wr1.Write((ChargeLinie1.Text & vbCrLf))
@@ -273,7 +273,7 @@ Public Class Garnetia
 
     End Sub
 
-    Private Sub AnzahLabelslLinie1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AnzahLabelslLinie1.TextChanged
+    Private Sub AnzahlLabelsLinie1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AnzahlLabelsLinie1.TextChanged
     End Sub
 
     Private Sub createcsapp()

@@ -13,8 +13,8 @@ Public Class MainWindowTests
         Assert.Equal("Nová šarže" & vbCrLf & "New batch", window.neueCharge2.Text)
         Assert.Equal({"Soubor", "Nastavení", "Adresáře"},
                      {window.DateiToolStripMenuItem.Text, window.EinstellungenToolStripMenuItem.Text, window.VerzeichnisseToolStripMenuItem.Text})
-        Assert.Equal({"A100", "15.12.2026 06:00:00", "250"}, {window.ChargeLinie1.Text, window.Label7.Text, window.AnzahLabelslLinie1.Text})
-        Assert.Equal({"B200", "15.12.2026 07:00:00", "500"}, {window.ChargeLinie2.Text, window.Label8.Text, window.AnzahLabelslLinie2.Text})
+        Assert.Equal({"A100", "15.12.2026 06:00:00", "250"}, {window.ChargeLinie1.Text, window.Label7.Text, window.AnzahlLabelsLinie1.Text})
+        Assert.Equal({"B200", "15.12.2026 07:00:00", "500"}, {window.ChargeLinie2.Text, window.Label8.Text, window.AnzahlLabelsLinie2.Text})
         Assert.Equal(ProgressBarStyle.Marquee, window.ProgressBar1.Style)
         Assert.Equal(ProgressBarStyle.Blocks, window.ProgressBar2.Style)
         Assert.Equal("4711", window.Label9.Text)
