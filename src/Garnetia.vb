@@ -75,7 +75,7 @@ Public Class Garnetia
 
         '// nur wenn CS
         mdoLng.menuelng()
-        ' Both test buttons are hidden at load, so the CODESOFT session in Button2_Click_2 is not
+        ' Both test buttons are hidden at load, so the CODESOFT session in Button2_Click is not
         ' opened from the normal form.
         Button1.Visible = False
         Button2.Visible = False
@@ -149,7 +149,7 @@ Public Class Garnetia
         Me.Visible = True
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSpeichernLinie1.Click
+    Private Sub btnSpeichernLinie1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSpeichernLinie1.Click
         '// Charge1 Speichern
         FNr = FreeFile()
         ' FileMode.Create overwrites any job file from an earlier batch. The four lines below, in
@@ -189,7 +189,7 @@ Public Class Garnetia
 
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSpeichernLinie2.Click
+    Private Sub btnSpeichernLinie2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSpeichernLinie2.Click
         '// Charge2 speichern
         FNr = FreeFile()
         Dim trigger1 As New FileStream(Linie2File, FileMode.Create)
@@ -286,11 +286,11 @@ Public Class Garnetia
     End Sub
 
 
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 
     End Sub
 
-    Public Sub Button2_Click_2(ByVal sender As Object, ByVal e As EventArgs) Handles Button2.Click
+    Public Sub Button2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button2.Click
         Dim label As Object
         csapp = New LabelManager2.Application()
         csapp.Visible = True
@@ -377,7 +377,7 @@ Public Class Garnetia
         ' Mono's NotifyIcon does not join the components container, so the form's Dispose
         ' misses it and its finalizer fails at exit while the tray icon is shown.
         NotifyIcon1.Dispose()
-        ' csapp is assigned only in Button2_Click_2, so it is usually Nothing here. Resume Next
+        ' csapp is assigned only in Button2_Click, so it is usually Nothing here. Resume Next
         ' lets the form close when these calls fail.
         On Error Resume Next
         csapp.Documents.CloseAll(False)
@@ -391,7 +391,7 @@ Public Class Garnetia
     ''' Only the first press counts, as a double click also raises a click; the right button is left
     ''' to the menu.
     ''' </summary>
-    Private Sub NotifyIcon1_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles NotifyIcon1.MouseDown
+    Private Sub NotifyIcon1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles NotifyIcon1.MouseDown
         If e.Button <> MouseButtons.Left OrElse e.Clicks <> 1 Then Exit Sub
         Me.NotifyIcon1.ContextMenu = Me.ContextMenu
         If Me.Visible = True Then

@@ -67,7 +67,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub TrayIconClickTogglesTheWindow()
         Dim window = ShowMainWindow()
-        Dim click = GetType(Garnetia).GetMethod("NotifyIcon1_MouseDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Dim click = GetType(Garnetia).GetMethod("NotifyIcon1_MouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         click.Invoke(window, {window.NotifyIcon1, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
         Assert.False(window.Visible)
         click.Invoke(window, {window.NotifyIcon1, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
