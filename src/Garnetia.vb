@@ -140,9 +140,9 @@ Public Class Garnetia
             ProgressBar2.Value = 0
         End If
 
-        Dim Objectfolder = programmfolder & "\" & EtikettenFolder1 & "\" & EtiketteLAB1
+        Dim labelFile1 = programmfolder & "\" & EtikettenFolder1 & "\" & EtiketteLAB1
 
-        Label9.Text = CS_Counter.Counter_cs(Objectfolder, "serial", Label9.Text)
+        Label9.Text = CS_Counter.Counter_cs(labelFile1, "serial", Label9.Text)
 
         ' The tray icon shares the form's context menu.
         Me.NotifyIcon1.ContextMenu = Me.ContextMenu
@@ -161,7 +161,7 @@ Public Class Garnetia
         ' The quantity comes from the INI value, not from AnzahlLabelsLinie1. That text box is
         ' disabled in the designer and only shows this value.
         wr1.Write(StandardMEnge1 & vbCrLf)
-        wr1.Write((ChargeLinie1.Text & vbCrLf))
+        wr1.Write(ChargeLinie1.Text & vbCrLf)
 
         wr1.Flush()
         trigger1.Close()
@@ -182,9 +182,9 @@ Public Class Garnetia
         ' FileMode.Append creates the log on first use and keeps earlier entries. The entry reads
         ' "Start Charge 1 ", then the batch, two spaces and the local time.
         Dim logstream1 As New FileStream(logfile1, FileMode.Append)
-        Dim logfi11 As New StreamWriter(logstream1)
-        logfi11.Write("Start Charge 1 " + ChargeLinie1.Text + "  " + DateTime.Now.ToString + vbCrLf)
-        logfi11.Flush()
+        Dim logWriter1 As New StreamWriter(logstream1)
+        logWriter1.Write("Start Charge 1 " + ChargeLinie1.Text + "  " + DateTime.Now.ToString + vbCrLf)
+        logWriter1.Flush()
         logstream1.Close()
 
     End Sub
@@ -192,15 +192,15 @@ Public Class Garnetia
     Private Sub btnSpeichernLinie2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSpeichernLinie2.Click
         '// Charge2 speichern
         FNr = FreeFile()
-        Dim trigger1 As New FileStream(Linie2File, FileMode.Create)
-        Dim wr1 As New StreamWriter(trigger1)
-        wr1.Write(programmfolder & "\" & EtikettenFolder2 & "\" & EtiketteLAB2 & vbCrLf)
-        wr1.Write(printername2 & vbCrLf)
-        wr1.Write(StandardMEnge2 & vbCrLf)
-        wr1.Write((ChargeLinie2.Text & vbCrLf))
+        Dim trigger2 As New FileStream(Linie2File, FileMode.Create)
+        Dim wr2 As New StreamWriter(trigger2)
+        wr2.Write(programmfolder & "\" & EtikettenFolder2 & "\" & EtiketteLAB2 & vbCrLf)
+        wr2.Write(printername2 & vbCrLf)
+        wr2.Write(StandardMEnge2 & vbCrLf)
+        wr2.Write(ChargeLinie2.Text & vbCrLf)
 
-        wr1.Flush()
-        trigger1.Close()
+        wr2.Flush()
+        trigger2.Close()
         neueCharge2.Enabled = True
         btnSpeichernLinie2.Enabled = False
         ChargeLinie2.Enabled = False
@@ -211,9 +211,9 @@ Public Class Garnetia
         IniFileSet.INI_WriteValueToFile("Charge", "timestamp2", DateTime.Now.ToString, App_Path() & IniFileSet.Name & ".ini")
         Label8.Text = INI_ReadValueFromFile("Charge", "timestamp2", "xxxx", App_Path() & IniFileSet.Name & ".ini")
         Dim logstream2 As New FileStream(logfile2, FileMode.Append)
-        Dim logfi12 As New StreamWriter(logstream2)
-        logfi12.Write("Start Charge 2 " + ChargeLinie2.Text + "  " + DateTime.Now.ToString + vbCrLf)
-        logfi12.Flush()
+        Dim logWriter2 As New StreamWriter(logstream2)
+        logWriter2.Write("Start Charge 2 " + ChargeLinie2.Text + "  " + DateTime.Now.ToString + vbCrLf)
+        logWriter2.Flush()
         logstream2.Close()
     End Sub
 
@@ -240,11 +240,11 @@ Public Class Garnetia
         ProgressBar1.Value = 0
         File.Delete(Linie1File)
         Dim logstream1 As New FileStream(logfile1, FileMode.Append)
-        Dim logfi11 As New StreamWriter(logstream1)
+        Dim logWriter1 As New StreamWriter(logstream1)
         ' The text box still holds the batch that is ending, because the operator can only edit it
         ' after this handler returns. So the stop entry names the old batch.
-        logfi11.Write("Stop Charge 1 " + ChargeLinie1.Text + "  " + DateTime.Now.ToString + vbCrLf)
-        logfi11.Flush()
+        logWriter1.Write("Stop Charge 1 " + ChargeLinie1.Text + "  " + DateTime.Now.ToString + vbCrLf)
+        logWriter1.Flush()
         logstream1.Close()
 
     End Sub
@@ -263,9 +263,9 @@ Public Class Garnetia
         ProgressBar2.Value = 0
         File.Delete(Linie2File)
         Dim logstream2 As New FileStream(logfile2, FileMode.Append)
-        Dim logfi12 As New StreamWriter(logstream2)
-        logfi12.Write("Stop Charge 2 " + ChargeLinie2.Text + "  " + DateTime.Now.ToString + vbCrLf)
-        logfi12.Flush()
+        Dim logWriter2 As New StreamWriter(logstream2)
+        logWriter2.Write("Stop Charge 2 " + ChargeLinie2.Text + "  " + DateTime.Now.ToString + vbCrLf)
+        logWriter2.Flush()
         logstream2.Close()
     End Sub
 
@@ -300,10 +300,9 @@ Public Class Garnetia
 
         label = csapp.ActiveDocument
 
-        Dim abl = csapp.ActiveDocument.Database.Find("0", "firstname", "jordan")
-        MsgBox(abl.ToString)
-        For Each xyz As Object In csapp.ActiveDocument.Variables
-            MsgBox(xyz.ToString)
+        MsgBox(csapp.ActiveDocument.Database.Find("0", "firstname", "jordan").ToString)
+        For Each variable As Object In csapp.ActiveDocument.Variables
+            MsgBox(variable.ToString)
 
         Next
 
