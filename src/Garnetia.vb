@@ -291,14 +291,11 @@ Public Class Garnetia
     End Sub
 
     Public Sub Button2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button2.Click
-        Dim label As Object
         csapp = New LabelManager2.Application()
         csapp.Visible = True
         csappdocs = csapp.Documents
         csappdoc = csapp.Documents.Open(programmfolder & "\" & EtikettenFolder1 & "\" & "identity.lab", True)
         MsgBox(programmfolder & "\" & EtikettenFolder1 & "\" & EtiketteLAB1)
-
-        label = csapp.ActiveDocument
 
         MsgBox(csapp.ActiveDocument.Database.Find("0", "firstname", "jordan").ToString)
         For Each variable As Object In csapp.ActiveDocument.Variables
@@ -311,7 +308,6 @@ Public Class Garnetia
 
     Private Sub ProgressBar1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProgressBar1.Click, ProgressBar2.Click
 
-        '// AG01
         Dim bar As ProgressBar = CType(sender, ProgressBar)
         bar.Minimum = 0
         bar.Maximum = 100
@@ -351,7 +347,6 @@ Public Class Garnetia
     End Sub
 
     Private Sub ToolStripStatusLabel1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim akttime = DateTime.Now.ToString
     End Sub
 
     Private Sub Label7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label7.Click

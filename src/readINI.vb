@@ -57,9 +57,7 @@ Module readINI
     ' Das eigentliche Lesen aus der INI
     Function readingall(ByVal varname As String, ByVal strSection As String, ByVal strKey As String, ByVal strDefault As String, ByVal strFile As String) As String
 
-        Dim datacheck As String
-        datacheck = INI_ReadValueFromFile(strSection, strKey, strDefault, strFile)
-        Return datacheck
+        Return INI_ReadValueFromFile(strSection, strKey, strDefault, strFile)
     End Function
 
 #End Region
